@@ -61,11 +61,11 @@ Public Class メイン
         Dim 再生曲 As String = ""
         If 音楽ファイル名.Count > 0 Then
             再生曲 = ""
-            ' Clip i is chosen when 変数 lies in [total(i), total(i+1)). With totals 2, 5 and 10, a
-            ' draw of 2 to 4 picks the first clip and 5 to 9 the second. A draw that matches no
-            ' range (1 or 10) falls through to the last clip below.
+            ' Clip i is chosen when total(i-1) < 変数 <= total(i), the first clip for 1 to total(0).
+            ' With totals 2, 5 and 10, a draw of 1 to 2 picks the first clip and 3 to 5 the second.
+            ' A draw past every earlier total (6 to 10) falls through to the last clip below.
             For i As Integer = 0 To 音楽ファイル名.Count - 2
-                If 音楽ファイル使用頻度(i) <= 変数 AndAlso 音楽ファイル使用頻度(i + 1) > 変数 Then
+                If 変数 <= 音楽ファイル使用頻度(i) Then
                     再生曲 = 音楽ファイル名(i)
                     Exit For
                 End If
