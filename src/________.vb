@@ -9,13 +9,13 @@ Public Class カウント設定画面
 
     Private Sub 決定_Click(sender As Object, e As EventArgs) Handles 決定.Click
         カウント数 = CInt(カウントテキスト.Text)
-        Me.Hide()
+        Me.Close()
     End Sub
 
 
     Private Sub キャンセル_Click(sender As Object, e As EventArgs) Handles キャンセル.Click
         カウント数 = 元カウント数
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub カウント設定画面_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

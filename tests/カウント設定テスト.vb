@@ -11,6 +11,7 @@ Public Class カウント設定テスト
                 DirectCast(If(button = "決定", d.決定, d.キャンセル), Button).PerformClick()
             End Sub)
         f.カウント設定ToolStripMenuItem.PerformClick()
+        Assert.True(f.Enabled)
     End Sub
 
     <Fact>
