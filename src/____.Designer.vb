@@ -602,6 +602,7 @@ Partial Class 各種設定
         '
         Me.Yテキスト.Font = New System.Drawing.Font("メイリオ", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128,Byte))
         Me.Yテキスト.Location = New System.Drawing.Point(287, 144)
+        Me.Yテキスト.MaxLength = 9
         Me.Yテキスト.Name = "Yテキスト"
         Me.Yテキスト.Size = New System.Drawing.Size(87, 39)
         Me.Yテキスト.TabIndex = 51
@@ -644,6 +645,7 @@ Partial Class 各種設定
         '
         Me.Xテキスト.Font = New System.Drawing.Font("メイリオ", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128,Byte))
         Me.Xテキスト.Location = New System.Drawing.Point(53, 144)
+        Me.Xテキスト.MaxLength = 9
         Me.Xテキスト.Name = "Xテキスト"
         Me.Xテキスト.Size = New System.Drawing.Size(87, 39)
         Me.Xテキスト.TabIndex = 47
@@ -710,6 +712,7 @@ Partial Class 各種設定
         '
         Me.高さテキスト.Font = New System.Drawing.Font("メイリオ", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128,Byte))
         Me.高さテキスト.Location = New System.Drawing.Point(287, 46)
+        Me.高さテキスト.MaxLength = 9
         Me.高さテキスト.Name = "高さテキスト"
         Me.高さテキスト.Size = New System.Drawing.Size(87, 39)
         Me.高さテキスト.TabIndex = 41
@@ -752,6 +755,7 @@ Partial Class 各種設定
         '
         Me.幅テキスト.Font = New System.Drawing.Font("メイリオ", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128,Byte))
         Me.幅テキスト.Location = New System.Drawing.Point(53, 48)
+        Me.幅テキスト.MaxLength = 9
         Me.幅テキスト.Name = "幅テキスト"
         Me.幅テキスト.Size = New System.Drawing.Size(87, 39)
         Me.幅テキスト.TabIndex = 37

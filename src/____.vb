@@ -445,8 +445,8 @@ Public Class 各種設定
         If (Me.使用頻度テキスト.Text = "") Then
             Me.使用頻度テキスト.Text = "1"
         End If
-        ' Zero is accepted; only empty or negative text is replaced with 1.
-        If (CInt(Me.使用頻度テキスト.Text) < 0) Then
+        ' Zero is accepted; only empty, negative or past Integer's range text is replaced with 1.
+        If (CDbl(Me.使用頻度テキスト.Text) < 0 OrElse CDbl(Me.使用頻度テキスト.Text) > Integer.MaxValue) Then
             Me.使用頻度テキスト.Text = "1"
         End If
     End Sub
@@ -454,8 +454,8 @@ Public Class 各種設定
         If (Me.目標テキスト.Text = "") Then
             Me.目標テキスト.Text = "0"
         End If
-        ' The goal is never negative, so 決定 can always convert it.
-        If (CInt(Me.目標テキスト.Text) < 0) Then
+        ' The goal is never negative nor past Integer's range, so 決定 can always convert it.
+        If (CDbl(Me.目標テキスト.Text) < 0 OrElse CDbl(Me.目標テキスト.Text) > Integer.MaxValue) Then
             Me.目標テキスト.Text = "0"
         End If
     End Sub

@@ -35,8 +35,8 @@ Public Class カウント設定画面
     End Sub
 
     Private Sub カウントテキスト_Validated(sender As Object, e As EventArgs) Handles カウントテキスト.Validated
-        ' Text that is not numeric or is negative falls back to "0".
-        If Not IsNumeric(カウントテキスト.Text) OrElse CInt(カウントテキスト.Text) < 0 Then カウントテキスト.Text = "0"
+        ' Text that is not numeric, is negative or is past Integer's range falls back to "0".
+        If Not IsNumeric(カウントテキスト.Text) OrElse CDbl(カウントテキスト.Text) < 0 OrElse CDbl(カウントテキスト.Text) > Integer.MaxValue Then カウントテキスト.Text = "0"
     End Sub
 
 End Class

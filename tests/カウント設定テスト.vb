@@ -33,6 +33,8 @@ Public Class カウント設定テスト
         Assert.Equal(0, 表示中().cnt)
         入力して("-3", "決定")
         Assert.Equal(0, 表示中().cnt)
+        入力して("99999999999", "決定")
+        Assert.Equal(0, 表示中().cnt)
         Using d As New カウント設定画面
             Dim 文字 As New KeyPressEventArgs("a"c), 数字 As New KeyPressEventArgs("5"c), 戻る As New KeyPressEventArgs(ChrW(Keys.Back))
             For Each e In {文字, 数字, 戻る}

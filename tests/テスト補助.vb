@@ -86,6 +86,13 @@ Public MustInherit Class 画面テスト
         Return w.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(子(c)))
     End Function
 
+    ''' <summary>Types text into box key by key, as the keyboard does.</summary>
+    Protected Shared Sub 打つ(box As TextBox, text As String)
+        For Each c In text
+            box.GetType().GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
     Protected Shared Sub 押す(w As Form, text As String)
         子(w).OfType(Of Button).First(Function(b) b.Text = text).PerformClick()
     End Sub

@@ -116,6 +116,9 @@ Public Class 各種設定テスト
     Public Sub 表示調整の幅高さと位置()
         設定を開く(2)
         s.自動調整チェック.Checked = False
+        s.幅テキスト.Text = ""
+        打つ(s.幅テキスト, "99999999999")
+        Assert.Equal("999999999", s.幅テキスト.Text)
         s.幅テキスト.Text = "200"
         s.高さテキスト.Text = "50"
         s.幅プラスボタン.PerformClick()
@@ -138,6 +141,9 @@ Public Class 各種設定テスト
         s.音楽ファイルテキスト.Text = 音1
         s.追加ボタン.PerformClick()
         s.音楽ファイルテキスト.Text = 音2
+        s.使用頻度テキスト.Text = "99999999999"
+        起こす(s.使用頻度テキスト, "Validated", EventArgs.Empty)
+        Assert.Equal("1", s.使用頻度テキスト.Text)
         s.使用頻度テキスト.Text = "2"
         s.追加ボタン.PerformClick()
         Dim 文言 = ""
@@ -160,6 +166,9 @@ Public Class 各種設定テスト
         設定を開く(4)
         Dim 音 = 一時ファイル()
         s.目標使用フラグチェック.Checked = True
+        s.目標テキスト.Text = "99999999999"
+        起こす(s.目標テキスト, "Validated", EventArgs.Empty)
+        Assert.Equal("0", s.目標テキスト.Text)
         s.目標テキスト.Text = "10"
         s.目標音楽テキスト.Text = 音
         s.決定.PerformClick()
