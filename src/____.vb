@@ -47,6 +47,7 @@ Public Class 各種設定
     Private 元縁無し As Boolean
     Private 元縁幅 As Double
     Private 元大きさ自動設定 As Boolean
+    Private 元背景透明 As Boolean
     ''' <summary>
     ''' Declared WithEvents so the counter's 変更 event can update the size fields.
     ''' </summary>
@@ -162,6 +163,8 @@ Public Class 各種設定
             Me.元縁幅 = Me.縁幅
             Me.最大桁数テキスト.Text = Me.最大桁数
             Me.元縁色 = Me.縁色
+            Me.元バックカラー = Me.バックカラー
+            Me.元背景透明 = Me.背景透明フラグ.Checked
             Me.元フォント = Me.フォント
             Me.元前カラー = Me.前カラー
             フォーマット表示例()
@@ -254,10 +257,13 @@ Public Class 各種設定
         End Set
     End Property
     ''' <summary>
-    ''' Restores the snapshot taken when the form was shown. Nothing is pushed to the counter here;
-    ''' it is just hidden.
+    ''' Restores the snapshot taken when the form was shown and hides the counter; 設定反映 then gives
+    ''' it the restored values.
     ''' </summary>
     Private Sub キャンセル_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles キャンセル.Click
+        ' Restored first: its CheckedChanged copies the controls into the properties, which the lines
+        ' below then restore.
+        Me.背景透明フラグ.Checked = Me.元背景透明
         Me.単位 = Me.元
         Me.頭 = Me.元頭
         Me.フォーマット = Me.元フォーマット
@@ -265,6 +271,7 @@ Public Class 各種設定
         Me.背景フラグ = Me.元背景フラグ
         Me.背景画 = Me.元背景画
         Me.縁色 = Me.元縁色
+        Me.バックカラー = Me.元バックカラー
         Me.縁無し = Me.元縁無し
         Me.縁幅 = Me.元縁幅
         Me.フォント = Me.元フォント

@@ -56,17 +56,22 @@ Public Class 各種設定テスト
         s.フォント設定ボタン.PerformClick()
         Assert.Equal(36, 表示中().カウントフォント.Size)
         For Each ボタン In {s.縁色設定ボタン, s.背景色設定ボタン}
-            開いたら("DialogForm", Sub(w)
-                                       Dim 色 = 子(w).OfType(Of Control).First(Function(c) c.GetType().Name = "SmallColorControl")
-                                       起こす(色, "Click", EventArgs.Empty)
-                                       押す(w, "Add To Custom Colors")
-                                       押す(w, "OK")
-                                   End Sub)
-            ボタン.PerformClick()
+            白を選ぶ(ボタン)
             Assert.True(File.Exists("CustomColor.dat"))
         Next
         Dim 白 = Color.White.ToArgb() And &HFFFFFF
         Assert.Equal({白, 白}, {表示中().縁色.ToArgb() And &HFFFFFF, 表示中().バックカラー.ToArgb() And &HFFFFFF})
+    End Sub
+
+    ''' <summary>Picks the colour dialog's first colour, white, which ボタン opens.</summary>
+    Private Sub 白を選ぶ(ボタン As Button)
+        開いたら("DialogForm", Sub(w)
+                                   Dim 色 = 子(w).OfType(Of Control).First(Function(c) c.GetType().Name = "SmallColorControl")
+                                   起こす(色, "Click", EventArgs.Empty)
+                                   押す(w, "Add To Custom Colors")
+                                   押す(w, "OK")
+                               End Sub)
+        ボタン.PerformClick()
     End Sub
 
     <Fact>
@@ -202,13 +207,16 @@ Public Class 各種設定テスト
 
     <Fact>
     Public Sub キャンセルは開いた時の値に戻して書く()
-        設定を開く()
+        設定を開く(1)
         s.頭テキスト.Text = "No."
         s.フォーマット３ラジオ.Checked = True
         s.不透明度テキスト.Text = "30"
         s.縁無しチェック.Checked = True
+        s.背景透明フラグ.Checked = False
+        白を選ぶ(s.背景色設定ボタン)
         s.キャンセル.PerformClick()
         Assert.True(f.Visible)
         Assert.Equal({"ボス", "1", "100", "False"}, {ini値("DEFALT", "atama"), ini値("DEFALT", "format"), ini値("DEFALT", "futoumeido"), ini値("DEFALT", "fuchinashi")})
+        Assert.Equal({"-12582848", "True"}, {ini値("DEFALT", "color"), ini値("DEFALT", "haikeitoumeiflg")})
     End Sub
 End Class
