@@ -74,9 +74,9 @@ Public Class メイン
                 再生曲 = 音楽ファイル名(音楽ファイル名.Count - 1)
             End If
         End If
-        ' No ordinary clip is loaded when the new count equals 目標. On that click only the target
-        ' clip below can set the URL.
-        If 再生曲 <> "" AndAlso 目標 <> m_カウンター.cnt Then
+        ' With the goal on, no ordinary clip is loaded when the new count equals 目標. On that click
+        ' only the target clip below sets the URL.
+        If 再生曲 <> "" AndAlso Not (目標使用フラグ AndAlso 目標 = m_カウンター.cnt) Then
             AxWindowsMediaPlayer1.URL = 再生曲
         End If
         If 目標使用フラグ AndAlso 目標 = m_カウンター.cnt Then
@@ -162,9 +162,7 @@ Public Class メイン
                 For intCnt As Integer = 0 To 音楽使用頻度リスト.Count - 2
                     str = str & 音楽使用頻度リスト(intCnt).ToString & ","
                 Next
-                ' The last weight is indexed by 音楽ファイルリスト's count, which relies on the weight and
-                ' file lists having the same length.
-                str = str & 音楽使用頻度リスト(音楽ファイルリスト.Count - 1).ToString
+                str = str & 音楽使用頻度リスト(音楽使用頻度リスト.Count - 1).ToString
             End If
             WritePrivateProfileString(カウンタ種類.SelectedItem, "音楽使用頻度リスト", str, iniFileName)
 
@@ -219,7 +217,8 @@ Public Class メイン
             カウンタ種類追加()
             表示.Text = "閉"
             ' A new counter is made on each open, so nothing from the previously selected type
-            ' carries over.
+            ' carries over. The old one is disposed.
+            m_カウンター.Dispose()
             m_カウンター = New カウンター
             ' A type with no saved count opens at 1.
             m_カウンター.cnt = GetPrivateProfileInt(カウンタ種類.SelectedItem, "count", 1, iniFileName)
@@ -412,7 +411,7 @@ Public Class メイン
                 For intCnt As Integer = 0 To 音楽使用頻度リスト.Count - 2
                     str = str & 音楽使用頻度リスト(intCnt).ToString & ","
                 Next
-                str = str & 音楽使用頻度リスト(音楽ファイルリスト.Count - 1).ToString
+                str = str & 音楽使用頻度リスト(音楽使用頻度リスト.Count - 1).ToString
             End If
             WritePrivateProfileString(カウンタ種類.SelectedItem, "音楽使用頻度リスト", str, iniFileName)
 
@@ -447,6 +446,7 @@ Public Class メイン
     ''' </summary>
     Private Sub 設定_Click(sender As Object, e As EventArgs) Handles 設定.Click
         カウンタ種類追加()
+        m_カウンター.Dispose()
         m_カウンター = New カウンター
         m_カウンター.cnt = GetPrivateProfileInt(カウンタ種類.SelectedItem, "count", 1, iniFileName)
         Dim str As String = StrDup(1024, " "c)
@@ -689,7 +689,7 @@ Public Class メイン
             For intCnt As Integer = 0 To 音楽使用頻度リスト.Count - 2
                 str = str & 音楽使用頻度リスト(intCnt).ToString & ","
             Next
-            str = str & 音楽使用頻度リスト(音楽ファイルリスト.Count - 1).ToString
+            str = str & 音楽使用頻度リスト(音楽使用頻度リスト.Count - 1).ToString
         End If
         WritePrivateProfileString(カウンタ種類.SelectedItem, "音楽使用頻度リスト", str, iniFileName)
 
@@ -736,6 +736,7 @@ Public Class メイン
         m_カウント設定画面.カウント数 = m_カウンター.cnt
         m_カウント設定画面.ShowDialog()
         m_カウンター.cnt = m_カウント設定画面.カウント数
+        m_カウント設定画面.Dispose()
         m_カウンター.背景画表示領域.Refresh()
     End Sub
     

@@ -312,8 +312,8 @@ Public Class 各種設定
         If (Me.画像ファイル参照.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Me.背景画テキスト.Text = Me.画像ファイル参照.FileName
             Me.Refresh()
-            Me.カウンター.Show()
         End If
+        Me.カウンター.Show()
     End Sub
     Private Sub 背景フラグチェック_CheckedChanged(sender As Object, e As System.EventArgs) Handles 背景フラグチェック.CheckedChanged
         Me.背景画テキスト.Enabled = Me.背景フラグチェック.Checked
@@ -615,7 +615,7 @@ Public Class 各種設定
 
         Dim gr As New System.Drawing.Drawing2D.GraphicsPath
         gr.AddString(textBuf, _
-            New System.Drawing.FontFamily(Me.フォント.Name), CInt(Me.フォント.Style), _
+            Me.フォント.FontFamily, CInt(Me.フォント.Style), _
             Me.フォント.SizeInPoints, _
             New System.Drawing.Point(3, 3), _
             System.Drawing.StringFormat.GenericDefault)
@@ -636,6 +636,7 @@ Public Class 各種設定
         e.Graphics.FillPath(brush, gr)
         pen.Dispose()
         brush.Dispose()
+        gr.Dispose()
         e.Graphics.SmoothingMode = oldSmoothMode
         e.Graphics.CompositingQuality = oldComp
 
