@@ -63,7 +63,7 @@ Public Class 各種設定テスト
         Assert.Equal({白, 白}, {表示中().縁色.ToArgb() And &HFFFFFF, 表示中().バックカラー.ToArgb() And &HFFFFFF})
     End Sub
 
-    ''' <summary>Picks the colour dialog's first colour, white, which ボタン opens.</summary>
+    ''' <summary>Picks white in the colour dialog that ボタン opens.</summary>
     Private Sub 白を選ぶ(ボタン As Button)
         開いたら("DialogForm", Sub(w)
                                    Dim 色 = 子(w).OfType(Of Control).First(Function(c) c.GetType().Name = "SmallColorControl")
