@@ -50,22 +50,22 @@ Public Class メイン
         m_カウンター.cnt += 1
         m_カウンター.背景画表示領域.Refresh()
         Dim rnd As New Random
-        Dim 変数 As Integer
-        ' Next's upper bound is exclusive, so 変数 runs from 1 to 最大値 inclusive. With no enabled
-        ' clip, 最大値 is 0 and 変数 stays 0.
+        Dim 乱数 As Integer
+        ' Next's upper bound is exclusive, so 乱数 runs from 1 to 最大値 inclusive. With no enabled
+        ' clip, 最大値 is 0 and 乱数 stays 0.
         If 最大値 > 0 Then
-            変数 = rnd.Next(1, 最大値 + 1)
+            乱数 = rnd.Next(1, 最大値 + 1)
         Else
-            変数 = 0
+            乱数 = 0
         End If
         Dim 再生曲 As String = ""
         If 音楽ファイル名.Count > 0 Then
             再生曲 = ""
-            ' Clip i is chosen when total(i-1) < 変数 <= total(i), the first clip for 1 to total(0).
+            ' Clip i is chosen when total(i-1) < 乱数 <= total(i), the first clip for 1 to total(0).
             ' With totals 2, 5 and 10, a draw of 1 to 2 picks the first clip and 3 to 5 the second.
             ' A draw past every earlier total (6 to 10) falls through to the last clip below.
             For i As Integer = 0 To 音楽ファイル名.Count - 2
-                If 変数 <= 音楽ファイル使用頻度(i) Then
+                If 乱数 <= 音楽ファイル使用頻度(i) Then
                     再生曲 = 音楽ファイル名(i)
                     Exit For
                 End If
@@ -316,8 +316,8 @@ Public Class メイン
             ' Split on an empty string still yields one empty element, so this check keeps the
             ' list empty when the key is missing or blank.
             If 音楽使用リスト_str.Count > 0 Then
-                For Each cnt As String In 音楽使用リスト_arr
-                    音楽使用リスト.Add(cnt)
+                For Each 項目 As String In 音楽使用リスト_arr
+                    音楽使用リスト.Add(項目)
                 Next
             End If
 
@@ -326,8 +326,8 @@ Public Class メイン
             Dim 音楽ファイルリスト_str As String = str.Substring(0, str.IndexOf(vbNullChar))
             Dim 音楽ファイルリスト_arr As String() = 音楽ファイルリスト_str.Split(","c)
             If 音楽ファイルリスト_str.Count > 0 Then
-                For Each cnt As String In 音楽ファイルリスト_arr
-                    音楽ファイルリスト.Add(cnt)
+                For Each 項目 As String In 音楽ファイルリスト_arr
+                    音楽ファイルリスト.Add(項目)
                 Next
             End If
 
@@ -337,8 +337,8 @@ Public Class メイン
             Dim 音楽使用頻度リスト_arr As String() = 音楽使用頻度リスト_str.Split(","c)
             If 音楽使用頻度リスト_str.Count > 0 Then
                 ' Each element is converted to Integer on Add, so a non-numeric entry throws.
-                For Each cnt As String In 音楽使用頻度リスト_arr
-                    音楽使用頻度リスト.Add(cnt)
+                For Each 項目 As String In 音楽使用頻度リスト_arr
+                    音楽使用頻度リスト.Add(項目)
                 Next
             End If
 
@@ -528,8 +528,8 @@ Public Class メイン
         Dim 音楽使用リスト_str As String = str.Substring(0, str.IndexOf(vbNullChar))
         Dim 音楽使用リスト_arr As String() = 音楽使用リスト_str.Split(","c)
         If 音楽使用リスト_str.Count > 0 Then
-            For Each cnt As String In 音楽使用リスト_arr
-                音楽使用リスト.Add(cnt)
+            For Each 項目 As String In 音楽使用リスト_arr
+                音楽使用リスト.Add(項目)
             Next
         End If
 
@@ -538,8 +538,8 @@ Public Class メイン
         Dim 音楽ファイルリスト_str As String = str.Substring(0, str.IndexOf(vbNullChar))
         Dim 音楽ファイルリスト_arr As String() = 音楽ファイルリスト_str.Split(","c)
         If 音楽ファイルリスト_str.Count > 0 Then
-            For Each cnt As String In 音楽ファイルリスト_arr
-                音楽ファイルリスト.Add(cnt)
+            For Each 項目 As String In 音楽ファイルリスト_arr
+                音楽ファイルリスト.Add(項目)
             Next
         End If
 
@@ -548,8 +548,8 @@ Public Class メイン
         Dim 音楽使用頻度リスト_str As String = str.Substring(0, str.IndexOf(vbNullChar))
         Dim 音楽使用頻度リスト_arr As String() = 音楽使用頻度リスト_str.Split(","c)
         If 音楽使用頻度リスト_str.Count > 0 Then
-            For Each cnt As String In 音楽使用頻度リスト_arr
-                音楽使用頻度リスト.Add(cnt)
+            For Each 項目 As String In 音楽使用頻度リスト_arr
+                音楽使用頻度リスト.Add(項目)
             Next
         End If
 

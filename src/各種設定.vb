@@ -23,7 +23,7 @@ Public Class 各種設定
     ''' Every live edit funnels through this event into 値変化反映.
     ''' </summary>
     Private Event 変化あり()
-    Private 元 As String
+    Private 元単位 As String
     Private 元頭 As String
     Private 元フォーマット As Integer
     Private 元最大桁数 As Integer
@@ -138,7 +138,7 @@ Public Class 各種設定
             ' keeping this False makes 値変化反映 ignore them, so half-loaded values are not pushed to
             ' the counter.
             Me.変化対応フラグ = False
-            Me.元 = Me.単位
+            Me.元単位 = Me.単位
             Me.単位テキスト.Text = Me.単位
             Me.元頭 = Me.頭
             Me.頭テキスト.Text = Me.頭
@@ -264,7 +264,7 @@ Public Class 各種設定
         ' Restored first: its CheckedChanged copies the controls into the properties, which the lines
         ' below then restore.
         Me.背景透明フラグ.Checked = Me.元背景透明
-        Me.単位 = Me.元
+        Me.単位 = Me.元単位
         Me.頭 = Me.元頭
         Me.フォーマット = Me.元フォーマット
         Me.最大桁数 = Me.元最大桁数
@@ -681,12 +681,12 @@ Public Class 各種設定
             colorDlg = Nothing
         End Try
     End Sub
-    Private Sub m_各種設定_不透明度変化() Handles Me.不透明度変化
+    Private Sub 各種設定_不透明度変化() Handles Me.不透明度変化
         ' The counter receives the new value first, then applies it.
         Me.カウンター.不透明度 = Me.不透明度
         Me.カウンター.不透明度設定()
     End Sub
-    Private Sub m_各種設定_値変化() Handles Me.値変化
+    Private Sub 各種設定_値変化() Handles Me.値変化
         Me.カウンター.単位 = Me.単位
         Me.カウンター.頭 = Me.頭
         Me.カウンター.フォーマット = Me.フォーマット
