@@ -84,7 +84,7 @@ Public Class カウンター
         e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         e.Graphics.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         Using gr As New Drawing2D.GraphicsPath, pen As New Pen(縁色, CSng(縁幅)), brush As New SolidBrush(カラー)
-            gr.AddString(textBuf, カウントフォント.FontFamily, CInt(カウントフォント.Style),
+            gr.AddString(textBuf, カウントフォント.FontFamily, カウントフォント.Style,
                 カウントフォント.SizeInPoints, New Point(カウンターX, カウンターY), StringFormat.GenericDefault)
             If Not 縁無し Then
                 e.Graphics.DrawPath(pen, gr)

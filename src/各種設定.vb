@@ -89,9 +89,9 @@ Public Class 各種設定
         ' The three lists are rebuilt in row order, so the same index refers to one entry in each.
         If Me.dgv再生音楽リスト.Rows.Count > 0 Then
             For i As Integer = 0 To Me.dgv再生音楽リスト.Rows.Count - 1 Step 1
-                Me.音楽使用リスト.Add(CBool(Me.dgv再生音楽リスト.Rows.Item(i).Cells(CInt(編集列.使用)).Value))
-                Me.音楽ファイルリスト.Add(CStr(Me.dgv再生音楽リスト.Rows.Item(i).Cells(CInt(編集列.ファイルフル)).Value))
-                Me.音楽使用頻度リスト.Add(CInt(Me.dgv再生音楽リスト.Rows.Item(i).Cells(CInt(編集列.頻度)).Value))
+                Me.音楽使用リスト.Add(CBool(Me.dgv再生音楽リスト.Rows.Item(i).Cells(編集列.使用).Value))
+                Me.音楽ファイルリスト.Add(CStr(Me.dgv再生音楽リスト.Rows.Item(i).Cells(編集列.ファイルフル).Value))
+                Me.音楽使用頻度リスト.Add(CInt(Me.dgv再生音楽リスト.Rows.Item(i).Cells(編集列.頻度).Value))
             Next
         End If
         If (Me.目標使用フラグチェック.Checked AndAlso Not (System.IO.File.Exists(Me.目標音楽テキスト.Text))) Then
@@ -195,10 +195,10 @@ Public Class 各種設定
             If (Me.音楽使用リスト.Count > 0) Then
                 For i As Integer = 0 To Me.音楽使用リスト.Count - 1 Step 1
                     Me.dgv再生音楽リスト.Rows.Add()
-                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.使用)).Value = Me.音楽使用リスト.Item(i)
-                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.ファイルフル)).Value = Me.音楽ファイルリスト.Item(i)
-                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.ファイル)).Value = System.IO.Path.GetFileName(Me.音楽ファイルリスト.Item(i))
-                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.頻度)).Value = Me.音楽使用頻度リスト.Item(i)
+                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.使用).Value = Me.音楽使用リスト.Item(i)
+                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.ファイルフル).Value = Me.音楽ファイルリスト.Item(i)
+                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.ファイル).Value = System.IO.Path.GetFileName(Me.音楽ファイルリスト.Item(i))
+                    Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.頻度).Value = Me.音楽使用頻度リスト.Item(i)
                 Next
                 Me.編集ボタン.Enabled = True
                 Me.編集キャンセルボタン.Enabled = False
@@ -409,10 +409,10 @@ Public Class 各種設定
         ' only and falls back to "1".
         If System.IO.File.Exists(音楽ファイルテキスト.Text) = True Then
             Me.dgv再生音楽リスト.Rows.Add()
-            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.使用)).Value = True
-            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.ファイルフル)).Value = 音楽ファイルテキスト.Text
-            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.ファイル)).Value = System.IO.Path.GetFileName(音楽ファイルテキスト.Text)
-            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(CInt(編集列.頻度)).Value = CInt(Me.使用頻度テキスト.Text)
+            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.使用).Value = True
+            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.ファイルフル).Value = 音楽ファイルテキスト.Text
+            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.ファイル).Value = System.IO.Path.GetFileName(音楽ファイルテキスト.Text)
+            Me.dgv再生音楽リスト.Rows.Item(Me.dgv再生音楽リスト.Rows.Count - 1).Cells(編集列.頻度).Value = CInt(Me.使用頻度テキスト.Text)
             Me.削除ボタン.Enabled = True
             Me.編集ボタン.Enabled = True
             Me.編集キャンセルボタン.Enabled = True
@@ -615,7 +615,7 @@ Public Class 各種設定
 
         Dim gr As New System.Drawing.Drawing2D.GraphicsPath
         gr.AddString(textBuf, _
-            Me.フォント.FontFamily, CInt(Me.フォント.Style), _
+            Me.フォント.FontFamily, Me.フォント.Style, _
             Me.フォント.SizeInPoints, _
             New System.Drawing.Point(3, 3), _
             System.Drawing.StringFormat.GenericDefault)
